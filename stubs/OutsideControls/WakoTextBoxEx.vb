@@ -1,0 +1,25 @@
+' Stand-in for the outside WakoTextBoxEx control, which no registry serves:
+' a TextBox that shows OnBackColor while it has the focus and OutBackColor once it loses it.
+Namespace WakoTextBoxEx
+    Public Class WakoTextBoxEx
+        Inherits TextBox
+
+        Public Property OnBackColor As Color
+        Public Property OutBackColor As Color
+
+        '---------------------------------------------------------------------------------
+        '   フォーカス取得
+        '---------------------------------------------------------------------------------
+        Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+            Me.BackColor = Me.OnBackColor
+            MyBase.OnEnter(e)
+        End Sub
+        '---------------------------------------------------------------------------------
+        '   フォーカス喪失
+        '---------------------------------------------------------------------------------
+        Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+            Me.BackColor = Me.OutBackColor
+            MyBase.OnLeave(e)
+        End Sub
+    End Class
+End Namespace
