@@ -10,6 +10,9 @@ Friend Class DialogDriver
     Private ReadOnly queStep As New Queue(Of Action(Of Form))
     Public ReadOnly lstCaption As New List(Of String)
 
+    '---------------------------------------------------------------------------------
+    '   手順の登録
+    '---------------------------------------------------------------------------------
     Public Sub New(ParamArray actStep() As Action(Of Form))
         For Each actOne In actStep
             queStep.Enqueue(actOne)
@@ -17,6 +20,9 @@ Friend Class DialogDriver
         tmrDriver.Start()
     End Sub
 
+    '---------------------------------------------------------------------------------
+    '   ダイアログへの応答
+    '---------------------------------------------------------------------------------
     Private Sub tmrDriver_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDriver.Tick
         If Application.OpenForms.Count = 0 Then Exit Sub
         Dim frmTop As Form = Application.OpenForms(Application.OpenForms.Count - 1)
@@ -33,6 +39,9 @@ Friend Class DialogDriver
         End If
     End Sub
 
+    '---------------------------------------------------------------------------------
+    '   破棄
+    '---------------------------------------------------------------------------------
     Public Sub Dispose() Implements IDisposable.Dispose
         tmrDriver.Dispose()
     End Sub

@@ -1,4 +1,7 @@
 Public Class RuleTests
+    '---------------------------------------------------------------------------------
+    '   月の加算
+    '---------------------------------------------------------------------------------
     <Fact>
     Public Sub Add_Month_Keeps_Form_And_Clamps_Month_End()
         Assert.Equal("2026/11/16", Add_Month("2026/12/16", -1))
@@ -6,6 +9,9 @@ Public Class RuleTests
         Assert.Equal("2026/02/28", Add_Month("2026/03/31", -1))
     End Sub
 
+    '---------------------------------------------------------------------------------
+    '   和暦変換
+    '---------------------------------------------------------------------------------
     <Fact>
     Public Sub Wareki_Eras_Change_On_Their_First_Day_And_Other_Values_Stay()
         Assert.Equal("昭和45/01/02", Convert_ORCADate_Wareki2("19700102"))
@@ -18,6 +24,9 @@ Public Class RuleTests
         Assert.Equal("18000101", Convert_ORCADate_Wareki2("18000101"))
     End Sub
 
+    '---------------------------------------------------------------------------------
+    '   バージョン情報
+    '---------------------------------------------------------------------------------
     <Fact>
     Public Sub About_Shows_Name_And_Version_Of_Assembly()
         Using drv As New DialogDriver(Sub(frm) CType(frm, frmAbout).cmdOK.PerformClick())
