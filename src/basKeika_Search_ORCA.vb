@@ -151,6 +151,8 @@ Module basKeika_Search_ORCA
             dlgSave.InitialDirectory = strPath
             dlgSave.Filter = strFilter
             dlgSave.Title = strTitle
+            '既存ファイルの確認はcmdOUT_Clickが行う
+            dlgSave.OverwritePrompt = False
             If dlgSave.ShowDialog() = DialogResult.OK Then
                 Return dlgSave.FileName
             End If
