@@ -6,7 +6,7 @@ Public Class KaniPassTests
     '---------------------------------------------------------------------------------
     '   ボタン押下の手順
     '---------------------------------------------------------------------------------
-    Private Shared Function Click(ByVal strButton As String) As Action(Of Form)
+    Friend Shared Function Click(ByVal strButton As String) As Action(Of Form)
         Return Sub(frm) CType(frm.Controls.Find(strButton, True)(0), Button).PerformClick()
     End Function
 

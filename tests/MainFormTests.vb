@@ -30,13 +30,6 @@ Public Class MainFormTests
     End Function
 
     '---------------------------------------------------------------------------------
-    '   試用の手順
-    '---------------------------------------------------------------------------------
-    Private Shared Function Trial() As Action(Of Form)
-        Return Sub(frm) CType(frm, frmKaniPass).cmdTrial.PerformClick()
-    End Function
-
-    '---------------------------------------------------------------------------------
     '   検索実行
     '---------------------------------------------------------------------------------
     Private Shared Function Search(ByVal frm As frmMain, ByVal strDay As String, ByVal strKikan As String, ByVal optSort As RadioButton, ByVal intCol As Integer) As String()
@@ -74,7 +67,7 @@ Public Class MainFormTests
     '---------------------------------------------------------------------------------
     <Fact>
     Public Sub Start_Lists_KeikaDays_Of_Stand_In_In_Trial_Mode()
-        Using drv As New DialogDriver(Trial()), frm = Show_Main()
+        Using drv As New DialogDriver(KaniPassTests.Click("cmdTrial")), frm = Show_Main()
             Assert.Equal({"2027/03/31", "2027/09/30"}, frm.cmbSDay.Items.Cast(Of String))
             Assert.EndsWith(" - 試用中", frm.Text)
             Assert.Empty(drv.lstCaption)
@@ -86,7 +79,7 @@ Public Class MainFormTests
     '---------------------------------------------------------------------------------
     <Fact>
     Public Sub Search_Shows_Every_Other_Row_In_Seven_Columns()
-        Using drv As New DialogDriver(Trial()), frm = Show_Main()
+        Using drv As New DialogDriver(KaniPassTests.Click("cmdTrial")), frm = Show_Main()
             Assert.Equal({"00001", "00021", "00103"}, Search(frm, "2027/03/31", "", frm.optSort1, 0))
             Assert.Equal({"00001", "ヤマダ タロウ", "山田 太郎", "男", "昭和45/01/02", "620000001", "アムロ錠５ｍｇ"},
                          frm.dgvData2.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))
@@ -101,7 +94,7 @@ Public Class MainFormTests
     '---------------------------------------------------------------------------------
     <Fact>
     Public Sub Search_Periods_Narrow_And_Sorts_Hold()
-        Using drv As New DialogDriver(Trial()), frm = Show_Main()
+        Using drv As New DialogDriver(KaniPassTests.Click("cmdTrial")), frm = Show_Main()
             Assert.Equal({"00001", "00021"}, Search(frm, "2027/03/31", "３か月前", frm.optSort1, 0))
             Assert.Equal({"00001"}, Search(frm, "2027/03/31", "１か月前", frm.optSort1, 0))
             Assert.Equal({"00001", "00103", "00021"}, Search(frm, "2027/03/31", "", frm.optSort2, 0))
@@ -115,7 +108,7 @@ Public Class MainFormTests
     '---------------------------------------------------------------------------------
     <Fact>
     Public Sub Search_Without_Date_Is_Refused()
-        Using drv As New DialogDriver(Trial()), frm = Show_Main()
+        Using drv As New DialogDriver(KaniPassTests.Click("cmdTrial")), frm = Show_Main()
             Assert.Empty(Search(frm, "", "", frm.optSort1, 0))
             Assert.Equal({"選択エラー"}, drv.lstCaption)
         End Using
@@ -127,7 +120,7 @@ Public Class MainFormTests
     <Fact>
     Public Sub CSV_Export_Writes_Header_And_Rows_In_Shift_JIS_And_Appends()
         Dim strFile = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".csv")
-        Using drv As New DialogDriver(Trial()), frm = Show_Main()
+        Using drv As New DialogDriver(KaniPassTests.Click("cmdTrial")), frm = Show_Main()
             Search(frm, "2027/09/30", "", frm.optSort1, 0)
             Assert.Equal(0, DGV2CSV(frm.dgvData2, strFile))
             Dim strExpected = """患者番号"",""フリガナ"",""患者名"",""性"",""生年月日"",""薬品コード"",""薬品名""" & vbCrLf &
