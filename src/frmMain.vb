@@ -18,8 +18,9 @@ Public Class frmMain
         Dim strFileName As String = ""
         Dim strFileName2 As String
 
-        ' With an empty grid the export ends silently.
+        ' With an empty grid the export ends with a message to search first.
         If dgvData2.Rows.Count = 0 Then
+            MessageBox.Show("検索実行後にCSV出力を実行して下さい。", "指定エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
@@ -39,10 +40,12 @@ Public Class frmMain
             Exit Sub
         End If
 
-        ' Answering No leaves the existing file in place, and the export still goes ahead.
+        ' Answering No leaves the existing file in place and cancels the export.
         If File.Exists(strFileName2) = True Then
             If MessageBox.Show("同一名のファイルがあります。削除後に実施しますか？", "削除確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 File.Delete(strFileName2)
+            Else
+                Exit Sub
             End If
         End If
         Cursor.Current = Cursors.WaitCursor
@@ -281,7 +284,7 @@ Public Class frmMain
         Catch ex As Exception
             ' Connection failures are recognised by their message text and clear NpgsqlConnOpen.
             ' Any other error shows its raw message.
-            If ex.Message.IndexOf("接続の確立に失敗") > 0 Then
+            If ex.Message.IndexOf("接続の確立に失敗") >= 0 Then
                 MessageBox.Show("ORCAに接続できません。", "ORCA接続エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 NpgsqlConnOpen = False
             Else

@@ -6,14 +6,14 @@ Public Class frmORCASetting2
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        ' Only empty fields are rejected; whitespace or a non-numeric digit count still passes.
-        If Me.txtKeta.TextLength = 0 OrElse Me.txtIPAdd.Text.Length = 0 Then
+        ' Empty fields and a digit count that is not a number are rejected before any global changes.
+        Dim intKeta As Integer
+        If Me.txtKeta.TextLength = 0 OrElse Me.txtIPAdd.Text.Length = 0 OrElse Integer.TryParse(Me.txtKeta.Text, intKeta) = False Then
             MessageBox.Show("全て指定して下さい。", "指定エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
         strORCAIPAddress = Me.txtIPAdd.Text
-        ' Non-numeric text throws here, before Put_Sys_ORCA2 runs.
-        intORCAKanjyaKeta = System.Convert.ToInt32(Me.txtKeta.Text)
+        intORCAKanjyaKeta = intKeta
         Dim lngRes As Integer
         lngRes = Put_Sys_ORCA2()
         Me.Close()

@@ -44,10 +44,12 @@ Public Class MainFormTests
     '   ORCA設定の保存と取消
     '---------------------------------------------------------------------------------
     <Fact>
-    Public Sub ORCASetting_Save_Lasts_And_Empty_Field_Or_Cancel_Keep_Old_Values()
+    Public Sub ORCASetting_Save_Lasts_And_Empty_Field_Bad_Digits_Or_Cancel_Keep_Old_Values()
         Using drv As New DialogDriver()
             Save_ORCASetting("127.0.0.1", "7")
             Save_ORCASetting("", "8")
+            Save_ORCASetting("localhost", "abc")
+            Assert.Equal("127.0.0.1", strORCAIPAddress)
             Using frmSub As New frmORCASetting2
                 frmSub.Show()
                 frmSub.txtIPAdd.Text = "192.0.2.1"
@@ -58,7 +60,7 @@ Public Class MainFormTests
             Get_Sys_ORCA2()
             Assert.Equal("127.0.0.1", strORCAIPAddress)
             Assert.Equal(7, intORCAKanjyaKeta)
-            Assert.Equal({"指定エラー"}, drv.lstCaption)
+            Assert.Equal({"指定エラー", "指定エラー"}, drv.lstCaption)
         End Using
     End Sub
 
