@@ -18,12 +18,6 @@ Public Class frmMain
         Dim strFileName As String = ""
         Dim strFileName2 As String
 
-        ' With an empty grid the export ends with a message to search first.
-        If dgvData2.Rows.Count = 0 Then
-            MessageBox.Show("検索実行後にCSV出力を実行して下さい。", "指定エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Exit Sub
-        End If
-
         If dgvData2.Rows.Count = 0 Then
             MessageBox.Show("検索実行後にCSV出力を実行して下さい。", "指定エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub

@@ -29,7 +29,7 @@ Public Class RuleTests
     '---------------------------------------------------------------------------------
     <Fact>
     Public Sub About_Shows_Name_And_Version_Of_Assembly()
-        Using drv As New DialogDriver(Sub(frm) CType(frm, frmAbout).cmdOK.PerformClick())
+        Using drv As New DialogDriver(KaniPassTests.Click("cmdOK"))
             Using frmSub As New frmAbout
                 frmSub.ShowDialog()
                 Assert.Equal("経過措置医薬品使用患者検索　ORCA版", frmSub.lblTitle.Text)
