@@ -15,7 +15,6 @@ Public Class frmMain
     '---------------------------------------------------------------------------------
     Private Sub cmdOUT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOUT.Click
         Dim intRtn As Integer = 0
-        Dim strFileName As String = ""
         Dim strFileName2 As String
 
         If dgvData2.Rows.Count = 0 Then
@@ -338,10 +337,8 @@ Public Class frmMain
     '---------------------------------------------------------------------------------
     Private Function Set_Data2(ByVal strWSQL As String) As Integer
         Dim intRtn As Integer = -1
-        Dim intRow As Integer = 0
         Dim intRecCount As Integer = 0
         Dim intWCount As Integer = 0
-        Dim intWCount2 As Integer = 0
         Dim strSex As String = ""
         Dim strBirthDay As String = ""
         Dim intColNo As Integer = 0
@@ -372,7 +369,6 @@ Public Class frmMain
                 ' intRecCount starts at -1 so the first Rows.Add lands at index 0. This relies on
                 ' the grid having been emptied above.
                 intRecCount = -1
-                intRow = 0
 
                 With dgvData2
                     .Visible = False
@@ -415,8 +411,6 @@ Public Class frmMain
 
                             .Rows(intRecCount).Cells(5).Value = NpgsqlDataRdr("RCODE").ToString.Trim
                             .Rows(intRecCount).Cells(6).Value = NpgsqlDataRdr("DNAME").ToString.Trim
-
-                            intRow += 1
                         End If
 
                         ' DoEvents keeps the form repainting while a long result is read.
@@ -452,7 +446,6 @@ Public Class frmMain
     '---------------------------------------------------------------------------------
     Private Function Set_Grid2() As Integer
         Dim intRtn As Integer
-        Dim intWCount As Integer
         Dim col As DataGridViewColumn
 
         intRtn = 0
