@@ -15,7 +15,7 @@ Public Class frmMain
     '---------------------------------------------------------------------------------
     Private Sub cmdOUT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOUT.Click
         Dim intRtn As Integer = 0
-        Dim strFileName2 As String
+        Dim strFileName As String
 
         If dgvData2.Rows.Count = 0 Then
             MessageBox.Show("検索実行後にCSV出力を実行して下さい。", "指定エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -24,30 +24,30 @@ Public Class frmMain
 
         ' The default file name carries a timestamp to the second, so separate exports get
         ' different names.
-        strFileName2 = Get_FileName("経過措置薬品使用患者検索結果" & Date.Now.ToString("yyyyMMdd-HHmmss") & ".csv", _
+        strFileName = Get_FileName("経過措置薬品使用患者検索結果" & Date.Now.ToString("yyyyMMdd-HHmmss") & ".csv", _
                         Get_AppPath2, "CSVファイル(*.csv)|*.csv|すべてのファイル(*.*)|*.*", "保存先の指定")
 
         'キャンセル？
-        If strFileName2.Length = 0 Then
+        If strFileName.Length = 0 Then
             MessageBox.Show("ファイル指定が必要です。", "ファイル名未指定", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
         ' Answering No leaves the existing file in place and cancels the export.
-        If File.Exists(strFileName2) = True Then
+        If File.Exists(strFileName) = True Then
             If MessageBox.Show("同一名のファイルがあります。削除後に実施しますか？", "削除確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                File.Delete(strFileName2)
+                File.Delete(strFileName)
             Else
                 Exit Sub
             End If
         End If
         Cursor.Current = Cursors.WaitCursor
 
-        intRtn = DGV2CSV(dgvData2, strFileName2)
+        intRtn = DGV2CSV(dgvData2, strFileName)
 
         ' DGV2CSV returning 0 means success. Any other value shows the failure message.
         If intRtn = 0 Then
-            MessageBox.Show(strFileName2 & "で出力しました。", "CSVファイル出力", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(strFileName & "で出力しました。", "CSVファイル出力", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("CSVファイルに失敗しました。", _
                             "エラー発生", _

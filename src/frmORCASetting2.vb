@@ -14,8 +14,8 @@ Public Class frmORCASetting2
         End If
         strORCAIPAddress = Me.txtIPAdd.Text
         intORCAKanjyaKeta = intKeta
-        Dim lngRes As Integer
-        lngRes = Put_Sys_ORCA2()
+        Dim intRtn As Integer
+        intRtn = Put_Sys_ORCA2()
         Me.Close()
     End Sub
 
