@@ -25,7 +25,7 @@ Public Class frmMain
         ' The default file name carries a timestamp to the second, so separate exports get
         ' different names.
         strFileName = Get_FileName("経過措置薬品使用患者検索結果" & Date.Now.ToString("yyyyMMdd-HHmmss") & ".csv", _
-                        Get_AppPath2, "CSVファイル(*.csv)|*.csv|すべてのファイル(*.*)|*.*", "保存先の指定")
+                        Get_AppPath, "CSVファイル(*.csv)|*.csv|すべてのファイル(*.*)|*.*", "保存先の指定")
 
         'キャンセル？
         If strFileName.Length = 0 Then
@@ -312,7 +312,7 @@ Public Class frmMain
     '   ヘルプ　マニュアル表示
     '--------------------------------------------------------------------------------- 
     Private Sub mnuHelpManual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpManual.Click
-        System.Diagnostics.Process.Start(Get_AppPath2() & "\manual.pdf")
+        System.Diagnostics.Process.Start(Get_AppPath() & "\manual.pdf")
 
     End Sub
     '---------------------------------------------------------------------------------
